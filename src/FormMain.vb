@@ -1647,7 +1647,9 @@ Public Class FormMain
     End Sub
 
     Private Sub MessageLog(ByVal text As String)
+        'Prints the sent sentence to the status log
 
+        If Main.MyFormLog.Visible Then Main.MyFormLog.Message(text)
     End Sub
 
     Private Sub StatusBar_PanelClick(ByVal sender As Object, ByVal e As System.Windows.Forms.StatusBarPanelClickEventArgs) Handles StatusBar.PanelClick
@@ -1745,6 +1747,7 @@ Public Class FormMain
         m_InputBearingOrigin = bearingOriginDestination
         m_InputBearingPosition = bearingPositionDestination
         m_InputBearingToSteer = headingDestination
+        m_InputXteLast = m_InputXte
         m_InputXte = xte
         m_InputWaypointId = name
         m_InputArrivalCircle = statusArrivedCircle

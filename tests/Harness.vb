@@ -1,0 +1,131 @@
+Imports System.Collections.Concurrent
+Imports System.IO
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Makes the forms the way Main.Main does and shows the main window on the test's thread. With
+''' ports, navpilot (the stand-in for the navigation program and the autopilot) holds COM10 and
+''' COM11 in the current folder first. The profile starts from the text given, else from no file.
+''' </summary>
+Public Class Harness
+    Implements IDisposable
+
+    Public Shared ReadOnly ProfileFile As String = Application.ExecutablePath.Substring(0, Application.ExecutablePath.Length - 3) & "ini"
+    Private ReadOnly m_Lines As New ConcurrentQueue(Of String)
+    Private ReadOnly m_Navpilot As Process
+
+    Public Sub New(Optional ports As Boolean = False, Optional profile As String = Nothing)
+        File.Delete("COM10")
+        File.Delete("COM11")
+        If profile Is Nothing Then File.Delete(ProfileFile) Else File.WriteAllText(ProfileFile, profile)
+        If ports Then
+            m_Navpilot = Process.Start(New ProcessStartInfo("./navpilot", ". 0") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+            AddHandler m_Navpilot.OutputDataReceived, Sub(sender, e) If e.Data IsNot Nothing Then m_Lines.Enqueue(e.Data)
+            m_Navpilot.BeginOutputReadLine()
+            Assert.StartsWith("./COM10", NextLine())
+            Assert.StartsWith("./COM11", NextLine())
+        End If
+        Main.MyFormAcquire = New FormAcquire
+        Main.MyFormLog = New FormLog
+        Main.MyFormMain = New FormMain
+        Main.MyFormOptions = New FormOptions
+        Main.MyFormSimulator = New FormSimulator
+        Main.MyFormMain.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' Off first, so that closing asks nothing; closing saves the profile.
+        Main.MyFormMain.OffsetStop(False)
+        Main.MyFormMain.Close()
+        For Each form As Form In {Main.MyFormMain, Main.MyFormAcquire, Main.MyFormLog, Main.MyFormOptions, Main.MyFormSimulator}
+            form.Dispose()
+        Next
+        If m_Navpilot IsNot Nothing Then
+            m_Navpilot.Kill()
+            m_Navpilot.WaitForExit()
+        End If
+        File.Delete("COM10")
+        File.Delete("COM11")
+    End Sub
+
+    ''' <summary>
+    ''' Serves the window's events until the condition holds, for at most the seconds given.
+    ''' </summary>
+    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 5) As Boolean
+        Dim limit As Date = Now.AddSeconds(seconds)
+        Do
+            Application.DoEvents()
+            If condition() Then Return True
+            Threading.Thread.Sleep(10)
+        Loop While Now < limit
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' The next line that navpilot printed (each line that PilotAid sent), or Nothing.
+    ''' </summary>
+    Public Function NextLine(Optional ByVal seconds As Double = 5) As String
+        Dim line As String = Nothing
+        WaitFor(Function() m_Lines.TryDequeue(line), seconds)
+        Return line
+    End Function
+
+    ''' <summary>
+    ''' Sends a line to PilotAid's input port as it is.
+    ''' </summary>
+    Public Sub Send(ByVal line As String)
+        m_Navpilot.StandardInput.WriteLine(line)
+        m_Navpilot.StandardInput.Flush()
+    End Sub
+
+    ''' <summary>
+    ''' Sends an APB sentence with its checksum; xte holds the magnitude and the direction to steer.
+    ''' </summary>
+    Public Sub SendApb(ByVal xte As String, ByVal bearing As String)
+        Send(WithChecksum("$GPAPB,A,A," & xte & ",N,V,V," & bearing & ",M,W1," & bearing & ",M," & bearing & ",M"))
+    End Sub
+
+    Public Shared Function WithChecksum(ByVal sentence As String) As String
+        Dim sum As Integer = 0
+        For Each c As Char In sentence.Substring(1)
+            sum = sum Xor AscW(c)
+        Next
+        Return sentence & "*" & sum.ToString("X2")
+    End Function
+
+    ''' <summary>
+    ''' Clicks a main window toolbar button as the mouse does: a toggle button flips first.
+    ''' </summary>
+    Public Shared Sub ClickToolbar(ByVal index As Integer)
+        Dim bar As ToolBar = Main.MyFormMain.ToolBar
+        Dim button As ToolBarButton = bar.Buttons(index)
+        If button.Style = ToolBarButtonStyle.ToggleButton Then button.Pushed = Not button.Pushed
+        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {New ToolBarButtonClickEventArgs(button)})
+    End Sub
+
+    Public Shared Sub PressKey(ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.MyFormMain, New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>
+    ''' Starts show, and once a modal window is up hands it to answer, which must close it.
+    ''' </summary>
+    Public Shared Sub OnModal(ByVal show As Action, ByVal answer As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each form As Form In Application.OpenForms
+                                       If form.Modal AndAlso form.Visible Then
+                                           timer.Stop()
+                                           answer(form)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        show()
+        timer.Dispose()
+    End Sub
+
+End Class
