@@ -18,6 +18,7 @@ Public Class Nmea183
     Private m_AutopilotInterval As Integer
     Private m_AutopilotLastTime As Date
     Private m_Compass As Boolean
+    Private m_Context As System.Threading.SynchronizationContext
     Private m_Debug As Boolean
     Private m_Reading As Boolean
     Private m_Thread As System.Threading.Thread
@@ -34,6 +35,7 @@ Public Class Nmea183
         Open()
 
         m_AutopilotLastTime = Date.MinValue
+        m_Context = System.Threading.SynchronizationContext.Current
         m_Reading = True
         m_Thread = New System.Threading.Thread(AddressOf NmeaRead)
         m_Thread.IsBackground = True
@@ -98,6 +100,9 @@ Public Class Nmea183
     Private Sub NmeaRead()
         Dim line As String
 
+        ' Reading begins once the opening thread serves its messages again: under Mono a window
+        ' still loading runs its handlers' Invoke on this thread, before it has finished starting.
+        If m_Context IsNot Nothing Then m_Context.Send(Sub(state) Return, Nothing)
         Do While m_Reading
             Try
                 line = ReadLine()

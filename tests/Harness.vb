@@ -7,7 +7,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Makes the forms the way Main.Main does and shows the main window on the test's thread. With
 ''' ports, navpilot (the stand-in for the navigation program and the autopilot) holds COM10 and
-''' COM11 in the current folder first. The profile starts from the text given, else from no file.
+''' COM11 in the current folder first, with the line given waiting there for PilotAid. The profile
+''' starts from the text given, else from no file. Without start, the test runs Main.Main itself.
 ''' </summary>
 Public Class Harness
     Implements IDisposable
@@ -16,7 +17,7 @@ Public Class Harness
     Private ReadOnly m_Lines As New ConcurrentQueue(Of String)
     Private ReadOnly m_Navpilot As Process
 
-    Public Sub New(Optional ports As Boolean = False, Optional profile As String = Nothing)
+    Public Sub New(Optional ByVal ports As Boolean = False, Optional ByVal profile As String = Nothing, Optional ByVal waiting As String = Nothing, Optional ByVal start As Boolean = True)
         File.Delete("COM10")
         File.Delete("COM11")
         If profile Is Nothing Then File.Delete(ProfileFile) Else File.WriteAllText(ProfileFile, profile)
@@ -26,7 +27,11 @@ Public Class Harness
             m_Navpilot.BeginOutputReadLine()
             Assert.StartsWith("./COM10", NextLine())
             Assert.StartsWith("./COM11", NextLine())
+            If waiting IsNot Nothing Then Send(waiting)
         End If
+        ' The window's thread, as in the program.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        If Not start Then Exit Sub
         Main.MyFormAcquire = New FormAcquire
         Main.MyFormLog = New FormLog
         Main.MyFormMain = New FormMain
@@ -37,8 +42,10 @@ Public Class Harness
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' Off first, so that closing asks nothing; closing saves the profile.
-        Main.MyFormMain.OffsetStop(False)
-        Main.MyFormMain.Close()
+        If Not Main.MyFormMain.IsDisposed Then
+            Main.MyFormMain.OffsetStop(False)
+            Main.MyFormMain.Close()
+        End If
         For Each form As Form In {Main.MyFormMain, Main.MyFormAcquire, Main.MyFormLog, Main.MyFormOptions, Main.MyFormSimulator}
             form.Dispose()
         Next

@@ -15,6 +15,22 @@ Public Class PortTests
     End Function
 
     <Fact>
+    Public Sub StartOpensThePortsInManualAndSendsWhatWaits()
+        Dim state As String = "", lines As New List(Of String)
+        ' The navigation program is sending before PilotAid starts.
+        Dim waiting As String = Harness.WithChecksum("$GPAPB,A,A,0.010,L,N,V,V,100.0,M,W1,100.0,M,100.0,M")
+        Using h As New Harness(ports:=True, waiting:=String.Join(vbLf, Enumerable.Repeat(waiting, 10)), start:=False)
+            Harness.OnModal(AddressOf Main.Main, Sub(form)
+                                                    state = Main.MyFormMain.StatusBar.Panels(0).Text
+                                                    lines.AddRange(Enumerable.Range(1, 10).Select(Function(i) h.NextLine()))
+                                                    form.Close()
+                                                End Sub)
+        End Using
+        Assert.Equal("Manual", state)
+        Assert.All(lines, Sub(line) Assert.Equal(Apb("0.010,L", "100.0"), line))
+    End Sub
+
+    <Fact>
     Public Sub ManualOffsetsTheBearingSent()
         Using h As New Harness(ports:=True)
             With Main.MyFormMain

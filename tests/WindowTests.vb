@@ -8,17 +8,15 @@ Public Class WindowTests
     <Fact>
     Public Sub StartWithoutPortsShowsTheMainWindowOff()
         Dim state As String = "", status As String = ""
-        IO.File.Delete(Harness.ProfileFile)
-        Harness.OnModal(AddressOf Main.Main, Sub(form)
-                                                state = Main.MyFormMain.StatusBar.Panels(0).Text
-                                                status = Main.MyFormMain.StatusBar.Panels(1).Text
-                                                form.Close()
-                                            End Sub)
+        Using New Harness(start:=False)
+            Harness.OnModal(AddressOf Main.Main, Sub(form)
+                                                    state = Main.MyFormMain.StatusBar.Panels(0).Text
+                                                    status = Main.MyFormMain.StatusBar.Panels(1).Text
+                                                    form.Close()
+                                                End Sub)
+        End Using
         Assert.Equal("Off", state)
         Assert.StartsWith("InputStart Error - ", status)
-        For Each form As Form In {Main.MyFormAcquire, Main.MyFormLog, Main.MyFormOptions, Main.MyFormSimulator}
-            form.Dispose()
-        Next
     End Sub
 
     <Fact>
