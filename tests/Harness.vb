@@ -109,11 +109,18 @@ Public Class Harness
         Dim bar As ToolBar = Main.MyFormMain.ToolBar
         Dim button As ToolBarButton = bar.Buttons(index)
         If button.Style = ToolBarButtonStyle.ToggleButton Then button.Pushed = Not button.Pushed
-        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {New ToolBarButtonClickEventArgs(button)})
+        Raise(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(button))
     End Sub
 
     Public Shared Sub PressKey(ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.MyFormMain, New Object() {New KeyEventArgs(key)})
+        Raise(Main.MyFormMain, "OnKeyUp", New KeyEventArgs(key))
+    End Sub
+
+    ''' <summary>
+    ''' Raises a control's event as Windows Forms does, through its protected On method.
+    ''' </summary>
+    Public Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(target, New Object() {e})
     End Sub
 
     ''' <summary>

@@ -205,6 +205,25 @@ Public Class PortTests
     End Sub
 
     <Fact>
+    Public Sub OptionsApplyRestartsThePortsOnlyWhenAPortChanged()
+        Using h As New Harness(ports:=True)
+            With Main.MyFormOptions
+                Main.MyFormMain.MenuItemOptionsInput.PerformClick()
+                h.SendApb("0.000,R", "100.0")
+                Assert.NotNull(h.NextLine())
+                .ButtonApply.PerformClick()
+                Assert.Equal(1, .ListBoxInputData.Items.Count)
+
+                .ComboBoxInputPort.Text = "COM12"
+                .ButtonApply.PerformClick()
+                Assert.Equal(0, .ListBoxInputData.Items.Count)
+                Assert.Equal("Off", Main.MyFormMain.StatusBar.Panels(0).Text)
+                Assert.StartsWith("InputStart Error - ", Main.MyFormMain.StatusBar.Panels(1).Text)
+            End With
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AutopilotIntervalSkipsSentencesAndCompassWrapsBearings()
         Using h As New Harness(ports:=True)
             Main.MyFormMain.OffsetStop(False)

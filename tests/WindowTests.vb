@@ -28,6 +28,8 @@ Public Class WindowTests
             Assert.True(options.Visible)
             Assert.Equal("Track", options.TabControl.SelectedTab.Text)
             Assert.Equal("5", options.TextBoxTrackBoatSpeed.Text)
+            Assert.Equal(IO.Ports.SerialPort.GetPortNames(), options.ComboBoxInputPort.Items.Cast(Of String)())
+            Assert.Equal({4800, 9600, 19200, 38400, 57600, 115200}, options.ComboBoxOutputRate.Items.Cast(Of Integer)())
             ' With boat speed 5 and the other defaults: 0.080 / (5 x sin 1° x 3 / 3600).
             Assert.Equal("1100.0", options.LabelTrackGainXte.Text)
 
@@ -70,6 +72,15 @@ Public Class WindowTests
                 Assert.Equal(offset, .m_OffsetBearing)
                 Assert.Equal("Start", simulator.ButtonStart.Text)
 
+                ' The spinners step by 1.414; the plots tell time and value under the mouse.
+                Harness.Raise(simulator.VScrollBarTrackBandwidth, "OnScroll", New ScrollEventArgs(ScrollEventType.SmallDecrement, 0))
+                Assert.Equal("141.4", simulator.TextBoxTrackBandwidth.Text)
+                Harness.Raise(simulator.VScrollBarTrackDamping, "OnScroll", New ScrollEventArgs(ScrollEventType.SmallIncrement, 0))
+                Assert.Equal(".500", simulator.TextBoxTrackDamping.Text)
+                Dim panel As Panel = simulator.PanelXte
+                Harness.Raise(panel, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, panel.Width \ 2, panel.Height, 0))
+                Assert.Equal("Time=150,  Xte=-0.040", simulator.ToolTip.GetToolTip(panel))
+
                 simulator.Close()
                 Assert.False(simulator.Visible)
                 Assert.Equal(FormMain.OffsetModes.Off, CType(.m_OffsetMode, FormMain.OffsetModes))
@@ -93,7 +104,7 @@ Public Class WindowTests
             Assert.False(log.Visible)
             Assert.Equal(0, log.ListBoxLog.Items.Count)
             Dim bar As StatusBar = Main.MyFormMain.StatusBar
-            GetType(StatusBar).GetMethod("OnPanelClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, New Object() {New StatusBarPanelClickEventArgs(bar.Panels(1), MouseButtons.Left, 1, 0, 0)})
+            Harness.Raise(bar, "OnPanelClick", New StatusBarPanelClickEventArgs(bar.Panels(1), MouseButtons.Left, 1, 0, 0))
             Assert.True(log.Visible)
         End Using
     End Sub
