@@ -235,7 +235,7 @@ Public Class PortTests
             port.NmeaOpen("COM10", "4800")
             h.SendApb("0.000,R", "370.0")
             h.SendApb("0.000,R", "5.0")
-            Harness.WaitFor(Function() False, 1.2)
+            Harness.WaitFor(Function() False, 1.5)
             h.SendApb("0.000,R", "-20.0")
             Harness.WaitFor(Function() headings.Count = 2)
             port.NmeaClose(AddressOf Application.DoEvents)
