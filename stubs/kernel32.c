@@ -39,7 +39,7 @@ static char **read_lines(const char *file_name, char **text, int *count)
     return lines;
 }
 
-/* Trims a range in place and returns its start; *end is set to its end. */
+/* Trims spaces off both ends of a range: returns its new start, and its new end in *trimmed_end. */
 static char *trim(char *start, char *end, char **trimmed_end)
 {
     while (start < end && isspace((unsigned char)*start))

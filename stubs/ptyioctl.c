@@ -1,7 +1,8 @@
 /*
  * Stand-in for a serial port's modem lines. Preloaded into mono (LD_PRELOAD), it lets the
  * modem-line read (TIOCMGET) that SerialPort.Open makes before it sets DTR and RTS succeed on a
- * pseudo-terminal, which has no modem lines and answers ENOTTY: no line is up. Every other call is passed on.
+ * pseudo-terminal, which has no modem lines and answers ENOTTY: no line is up. Every other call
+ * is passed on.
  */
 #define _GNU_SOURCE
 #include <dlfcn.h>
