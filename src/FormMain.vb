@@ -839,7 +839,7 @@ Public Class FormMain
             Else
                 m_OutputBearing = m_OutputBearingLast - limitAdjust
             End If
-            If m_OutputBearing > 360 Then
+            If m_OutputBearing >= 360 Then
                 m_OutputBearing -= 360
             ElseIf m_OutputBearing < 0 Then
                 m_OutputBearing += 360

@@ -247,7 +247,7 @@ Public Class FormOptions
             .MenuItemViewIndicateBearing.Checked = CheckBoxMiscIndicateBearing.Checked
             .MenuItemViewOnTop.Checked = CheckBoxMiscOnTop.Checked
             .TopMost = CheckBoxMiscOnTop.Checked
-            ' "80%" or "80" both give 0.8. Empty text raises an exception.
+            ' "80%" or "80" both give 0.8.
             .Opacity = CDbl(TextBoxMiscOpacity.Text.Replace("%", "")) / 100
 
         End With
@@ -279,8 +279,8 @@ Public Class FormOptions
 
         ' move over
         restartRequired = False
-        ' Each section converts its text boxes in turn, so a text that does not convert raises an
-        ' exception after earlier sections are already applied.
+        ' Each section converts its text boxes in turn; Apply and OK come here only once
+        ' BoxesNumeric has found a number in each of them.
         InputGet(restartRequired)
         ManualGet()
         MiscGet()
@@ -311,13 +311,30 @@ Public Class FormOptions
         WindowSet()
     End Sub
 
+    ''' <summary>
+    ''' False, after a message naming the text, when a box that WindowGet converts holds no number.
+    ''' </summary>
+    Private Function BoxesNumeric() As Boolean
+        For Each Box As TextBox In New TextBox() {TextBoxInputApbInterval, TextBoxManualBearingRange, _
+                TextBoxManualBearingRate, TextBoxManualXteAlarm, TextBoxMiscOpacity, TextBoxTrackBandwidth, _
+                TextBoxTrackBoatSpeed, TextBoxTrackDamping, TextBoxTrackXteLimit}
+            If Not IsNumeric(Box.Text.Replace("%", "")) Then
+                MsgBox("""" & Box.Text & """ is not a number.", MsgBoxStyle.Exclamation, "PilotAid - Options")
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+
     Private Sub ButtonApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonApply.Click
+        If Not BoxesNumeric() Then Exit Sub
         WindowGet()
         ' Reloads the fields so the shown gains are recomputed from the values just applied.
         WindowSet()
     End Sub
 
     Private Sub ButtonOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOk.Click
+        If Not BoxesNumeric() Then Exit Sub
         WindowGet()
         Me.Hide()
     End Sub

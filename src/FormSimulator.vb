@@ -13,6 +13,8 @@ Partial Public Class FormSimulator
         If m_ProcessRunning Then
             m_ProcessRunning = False
             ButtonStart.Text = "Start"
+        ElseIf Not BoxesNumeric() Then
+            MsgBox("Each box must hold a number.", MsgBoxStyle.Exclamation, "PilotAid - Simulator")
         Else
             m_ProcessRunning = True
             ButtonStart.Text = "Stop"
@@ -28,6 +30,8 @@ Partial Public Class FormSimulator
     End Sub
 
     Private Sub Process()
+        ' A box that holds no number leaves the plots as they are.
+        If Not BoxesNumeric() Then Exit Sub
         Dim TotalTime As Integer = CType(TextBoxTime.Text, Integer)
         Dim BearingMin As Double = CType(TextBoxBearingMin.Text, Double)
         Dim BearingMax As Double = CType(TextBoxBearingMax.Text, Double)
@@ -243,7 +247,7 @@ Partial Public Class FormSimulator
         Static LastX As Integer '' X coordinate
         Static LastY As Integer '' Y coordinate
         '' Window "Mouse Over" operation
-        If e.X = LastX And e.Y = LastY Then Exit Sub
+        If (e.X = LastX And e.Y = LastY) OrElse Not BoxesNumeric() Then Exit Sub
         ' Inverse of the plot mapping. Example: a width of 712 and a time of 300 at x = 356 gives
         ' 150.
         Dim Time As Double = CType(TextBoxTime.Text, Double) * e.X / PanelXte.Width
@@ -265,7 +269,7 @@ Partial Public Class FormSimulator
             Handles PanelBearing.MouseMove
         Static LastX As Integer '' X coordinate
         Static LastY As Integer '' Y coordinate
-        If e.X = LastX And e.Y = LastY Then Exit Sub
+        If (e.X = LastX And e.Y = LastY) OrElse Not BoxesNumeric() Then Exit Sub
         Dim Time As Double = CType(TextBoxTime.Text, Double) * e.X / PanelBearing.Width
         Dim Bearing As Double = (PanelBearing.Height - e.Y) * _
                         (CType(TextBoxBearingMax.Text, Double) - _
@@ -285,6 +289,7 @@ Partial Public Class FormSimulator
         ' Cancel and hide so the same instance can be shown again. The simulation is stopped on
         ' every close.
         WindowClosing()
+        m_ProcessRunning = False
         e.Cancel = True
         Me.Hide()
     End Sub
@@ -354,6 +359,18 @@ Partial Public Class FormSimulator
         End With
     End Sub
 
+    ''' <summary>
+    ''' True when each box that the runs, the spinners and the tooltips convert holds a number.
+    ''' </summary>
+    Private Function BoxesNumeric() As Boolean
+        For Each Box As TextBox In New TextBox() {TextBoxTime, TextBoxBearingMin, TextBoxBearingMax, _
+                TextBoxOffsetMin, TextBoxOffsetMax, TextBoxXteMin, TextBoxXteMax, TextBoxGain, _
+                TextBoxXteOffset, TextBoxOffsetOffset, TextBoxBearingOffset, TextBoxTrackBandwidth, TextBoxTrackDamping}
+            If Not IsNumeric(Box.Text) Then Return False
+        Next
+        Return True
+    End Function
+
     Private Sub WindowClosing()
         With MyFormMain
             .SimulateStop()
@@ -364,6 +381,7 @@ Partial Public Class FormSimulator
         ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) _
         Handles VScrollBarTrackBandwidth.Scroll
 
+        If Not BoxesNumeric() Then Exit Sub
         Dim TrackBandwidth As Double = CType(TextBoxTrackBandwidth.Text, Double)
         With MyFormMain
             Select Case e.Type
@@ -384,6 +402,7 @@ Partial Public Class FormSimulator
         ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) _
         Handles VScrollBarTrackDamping.Scroll
 
+        If Not BoxesNumeric() Then Exit Sub
         Dim TrackDamping As Double = CType(TextBoxTrackDamping.Text, Double)
         With MyFormMain
             Select Case e.Type
@@ -424,7 +443,7 @@ Partial Public Class FormSimulator
                 Handles PanelOffset.MouseMove
         Static LastX As Integer '' X coordinate
         Static LastY As Integer '' Y coordinate
-        If e.X = LastX And e.Y = LastY Then Exit Sub
+        If (e.X = LastX And e.Y = LastY) OrElse Not BoxesNumeric() Then Exit Sub
         Dim Time As Double = CType(TextBoxTime.Text, Double) * e.X / PanelOffset.Width
         Dim Offset As Double = (PanelOffset.Height - e.Y) * _
                         (CType(TextBoxOffsetMax.Text, Double) - _

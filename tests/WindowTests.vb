@@ -46,6 +46,18 @@ Public Class WindowTests
             Assert.Equal("7", options.TextBoxTrackBoatSpeed.Text)
             Assert.Equal(12.0, Main.MyFormMain.m_OffsetBearingRangeLimit)
 
+            ' A box that holds no number is named, and nothing is applied; OK keeps the window open.
+            Dim message As String = ""
+            options.TextBoxManualBearingRange.Text = "15"
+            options.TextBoxTrackDamping.Text = ""
+            Harness.OnModal(AddressOf options.ButtonOk.PerformClick, Sub(form)
+                                                                        message = form.Text
+                                                                        form.DialogResult = DialogResult.OK
+                                                                    End Sub)
+            Assert.Equal("PilotAid - Options", message)
+            Assert.True(options.Visible)
+            Assert.Equal(12.0, Main.MyFormMain.m_OffsetBearingRangeLimit)
+
             options.TextBoxTrackBoatSpeed.Text = "9"
             options.ButtonCancel.PerformClick()
             Assert.False(options.Visible)
@@ -81,7 +93,20 @@ Public Class WindowTests
                 Harness.Raise(panel, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, panel.Width \ 2, panel.Height, 0))
                 Assert.Equal("Time=150,  Xte=-0.040", simulator.ToolTip.GetToolTip(panel))
 
-                simulator.Close()
+                ' Closing during a real-time run ends the run where it is.
+                Dim closedXte As Double
+                Dim closer As New Timer With {.Interval = 500}
+                AddHandler closer.Tick, Sub()
+                                            closer.Stop()
+                                            simulator.Close()
+                                            closedXte = Main.MyFormMain.m_InputXte
+                                        End Sub
+                simulator.TextBoxTime.Text = "12"
+                simulator.CheckBoxRealTime.Checked = True
+                closer.Start()
+                simulator.ButtonStart.PerformClick()
+                Assert.Equal(closedXte, .m_InputXte)
+                Assert.Equal("Start", simulator.ButtonStart.Text)
                 Assert.False(simulator.Visible)
                 Assert.Equal(FormMain.OffsetModes.Off, CType(.m_OffsetMode, FormMain.OffsetModes))
             End With
