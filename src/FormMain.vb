@@ -225,19 +225,15 @@ Public Class FormMain
 
         Main.MyFormOptions.ListBoxInputData.Items.Clear()
 
-        Dim inputComm As Nmea183 = m_InputComm
-
         Try
-            If CType(inputComm, System.IO.Ports.SerialPort).IsOpen Then inputComm.NmeaClose(AddressOf Application.DoEvents)
-            inputComm.NmeaSetAutopilot(True, 0)
-            inputComm.NmeaSetUnits(Nmea183.NmeaUnitsBearing.Compass)
-            inputComm.NmeaOpen(m_InputCommPort, m_InputCommRate)
+            If m_InputComm.IsOpen Then m_InputComm.NmeaClose(AddressOf Application.DoEvents)
+            m_InputComm.NmeaSetAutopilot(True, 0)
+            m_InputComm.NmeaSetUnits(Nmea183.NmeaUnitsBearing.Compass)
+            m_InputComm.NmeaOpen(m_InputCommPort, m_InputCommRate)
         Catch ex As Exception
             MessageStatus("InputStart Error - " & ex.Message)
             Return False
         End Try
-
-        inputComm = Nothing
 
         m_InputApbLastTime = Now
         m_InputApbLastValid = False
@@ -252,21 +248,17 @@ Public Class FormMain
 
         Main.MyFormOptions.ListBoxOutputData.Items.Clear()
 
-        Dim outputComm As Nmea183 = m_OutputComm
-
         Try
-            If CType(outputComm, System.IO.Ports.SerialPort).IsOpen Then outputComm.NmeaClose(AddressOf Application.DoEvents)
+            If m_OutputComm.IsOpen Then m_OutputComm.NmeaClose(AddressOf Application.DoEvents)
             ' When both names match, the output port stays closed and OutputProcess writes through
             ' the input port.
             If m_InputCommPort <> m_OutputCommPort Then
-                outputComm.NmeaOpen(m_OutputCommPort, m_OutputCommRate)
+                m_OutputComm.NmeaOpen(m_OutputCommPort, m_OutputCommRate)
             End If
         Catch ex As Exception
             MessageStatus("OutputStart Error - " & ex.Message)
             Return False
         End Try
-
-        outputComm = Nothing
 
         Return True
     End Function
@@ -275,21 +267,13 @@ Public Class FormMain
 
         TimerInput.Enabled = False
 
-        Dim inputComm As Nmea183 = m_InputComm
-
-        If CType(inputComm, System.IO.Ports.SerialPort).IsOpen Then inputComm.NmeaClose(AddressOf Application.DoEvents)
-
-        inputComm = Nothing
+        If m_InputComm.IsOpen Then m_InputComm.NmeaClose(AddressOf Application.DoEvents)
 
     End Sub
     Private Sub OutputStop()
         'Stops the output feed
 
-        Dim outputComm As Nmea183 = m_OutputComm
-
-        If CType(outputComm, System.IO.Ports.SerialPort).IsOpen Then outputComm.NmeaClose(AddressOf Application.DoEvents)
-
-        outputComm = Nothing
+        If m_OutputComm.IsOpen Then m_OutputComm.NmeaClose(AddressOf Application.DoEvents)
     End Sub
     Private Sub MessageState(ByVal text As String)
         'Prints the message text to the state field
@@ -685,9 +669,9 @@ Public Class FormMain
             ' This must match the rule in OutputStart: one shared port means writing through
             ' m_InputComm.
             If m_InputCommPort = m_OutputCommPort Then
-                CType(m_InputComm, System.IO.Ports.SerialPort).Write(outApb & vbCrLf)
+                m_InputComm.Write(outApb & vbCrLf)
             Else
-                CType(m_OutputComm, System.IO.Ports.SerialPort).Write(outApb & vbCrLf)
+                m_OutputComm.Write(outApb & vbCrLf)
             End If
         Catch ex As Exception
             ' A write failure stops offsetting and closes both ports.
