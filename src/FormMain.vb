@@ -409,12 +409,12 @@ Public Class FormMain
     Private Sub IndicateTickInput()
         Static indicator As Integer = -1
 
-        Static inputXteColor As Color
+        Static inputBearingColor As Color
         Static inputXteUsed As Boolean
 
         If indicator = -1 And MenuItemViewIndicateAPB.Checked Then
             If m_InputProcessed Then
-                inputXteColor = Color.Gray          'Set bearing icon color ...
+                inputBearingColor = Color.Gray      'Set bearing icon color ...
                 indicator = 0                       'Start icon
                 inputXteUsed = True                 '...and XTE icon color
                 m_InputProcessed = False            'Clear input data has beeen processed flag
@@ -423,8 +423,8 @@ Public Class FormMain
 
         Select Case indicator
             Case 0      'Start
-                LabelInputBearing.BackColor = inputXteColor
-                If inputXteUsed Then LabelInputXTE.BackColor = inputXteColor
+                LabelInputBearing.BackColor = inputBearingColor
+                If inputXteUsed Then LabelInputXTE.BackColor = inputBearingColor
                 indicator += 1
             Case 1      'Pause
                 indicator += 1
@@ -446,14 +446,14 @@ Public Class FormMain
         Static indicator As Integer = -1
 
         Static offsetBearingColor As Color
-        Static OutputButtonImage As Integer
+        Static configButtonImage As Integer
 
         If indicator = -1 Then
             If m_OffsetMode <> OffsetModes.Dodge Then
                 If m_OffsetXteAlarmed Then
                     offsetBearingColor = Color.Red
                     indicator = 0
-                    OutputButtonImage = 6
+                    configButtonImage = 6
                     If m_OffsetMode = OffsetModes.Track Or m_OffsetMode = OffsetModes.Simulate Then
                         If ToolBar.Buttons(ToolbarButtons.Audio).Pushed Then
                             Beep()
@@ -462,7 +462,7 @@ Public Class FormMain
                 ElseIf m_OffsetBearingLimited Or m_TrackXteLimited Then
                     offsetBearingColor = Color.Yellow
                     indicator = 0
-                    OutputButtonImage = 7
+                    configButtonImage = 7
                 End If
             End If
         End If
@@ -472,7 +472,7 @@ Public Class FormMain
                 LabelOffsetBearing.BackColor = offsetBearingColor
                 If m_OffsetMode = OffsetModes.Track Or m_OffsetMode = OffsetModes.Simulate Then
                     If ToolBar.Buttons(ToolbarButtons.Config).Pushed = False Then
-                        ToolBar.Buttons(ToolbarButtons.Config).ImageIndex = OutputButtonImage
+                        ToolBar.Buttons(ToolbarButtons.Config).ImageIndex = configButtonImage
                     End If
                 End If
                 indicator += 1
@@ -1085,7 +1085,7 @@ Public Class FormMain
 
                 'Set control widths
                 scratch = GroupBoxData.Width + (GroupBoxData.Left * 2)
-                Dim statusBarPanel2Height As Integer
+                Dim statusBarWidth As Integer
                 Dim statusBarPanel2Size As SizeF
 
                 'Determine scratch width to fit all frames and status text if any
@@ -1094,9 +1094,9 @@ Public Class FormMain
                     ' pixels.
                     statusBarPanel2Size = .MeasureString(StatusBar.Panels(1).Text, StatusBar.Font)
                     .Dispose()
-                    statusBarPanel2Height = CInt(StatusBar.Panels(0).Width + statusBarPanel2Size.Width + 8)
+                    statusBarWidth = CInt(StatusBar.Panels(0).Width + statusBarPanel2Size.Width + 8)
                 End With
-                If statusBarPanel2Height > scratch Then scratch = statusBarPanel2Height
+                If statusBarWidth > scratch Then scratch = statusBarWidth
                 Me.Width = Me.Width - Me.ClientSize.Width + scratch - 1
 
             Case OffsetModes.Manual
