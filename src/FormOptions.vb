@@ -70,7 +70,7 @@ Public Class FormOptions
             Me.TextBoxManualBearingRange.Text = CStr(.m_OffsetBearingRangeLimit)
             Me.TextBoxManualBearingRate.Text = CStr(.m_OffsetBearingRateLimit)
             ' SelectedIndex raises an exception when the stored source is outside 0 to 2.
-            Me.ComboBoxManualBearingSource.SelectedIndex = CInt(.m_OffsetBearingSource)
+            Me.ComboBoxManualBearingSource.SelectedIndex = .m_OffsetBearingSource
             Me.TextBoxManualXteAlarm.Text = CStr(.m_OffsetXteAlarmLimit)
 
         End With
@@ -86,7 +86,7 @@ Public Class FormOptions
             Dim FF As Double
 
             Me.TextBoxTrackBandwidth.Text = CStr(.m_TrackBandwidth)
-            Me.ComboBoxTrackBearingSource.SelectedIndex = CInt(.m_TrackBearingSource)
+            Me.ComboBoxTrackBearingSource.SelectedIndex = .m_TrackBearingSource
             Me.TextBoxTrackBoatSpeed.Text = CStr(.m_TrackBoatSpeed)
             Me.TextBoxTrackDamping.Text = CStr(.m_TrackDamping)
             Me.TextBoxTrackXteLimit.Text = CStr(.m_TrackXteRangeLimit)
@@ -98,9 +98,9 @@ Public Class FormOptions
             k1 = 4 / Bandwidth / (4 * Damping ^ 2 + 1)
             k2 = 4 / Bandwidth - k1
             ' Sideways drift in nautical miles per interval for a 1 degree heading error:
-            ' 0.0174533 converts 1 degree to radians, and knots times seconds/3600 gives miles.
+            ' Math.PI / 180 converts 1 degree to radians, and knots times seconds/3600 gives miles.
             ' With the defaults (7 kts, 3 s): 7 * 0.017452 * 3 / 3600 = 0.0001018.
-            FF = .m_TrackBoatSpeed * Math.Sin(1 * 0.017453292519943295) * .m_InputApbInterval / 3600 ' deplacement per interval
+            FF = .m_TrackBoatSpeed * Math.Sin(Math.PI / 180) * .m_InputApbInterval / 3600 ' deplacement per interval
 
             ' NOTES:
             '       k2/FF   -> XTE Correction Gain                      (APB Gain)
@@ -189,24 +189,20 @@ Public Class FormOptions
             TextBoxInputApbInterval.Text = CStr(.m_InputApbInterval)
 
             'INPUT PORT
-            Dim PortList() As String
             ComboBoxInputPort.Items.Clear()
-            PortList = .GetCommPorts()
-            For Each PortItem As String In PortList
+            For Each PortItem As String In .GetCommPorts()
                 ComboBoxInputPort.Items.Add(PortItem)
             Next
             ' The combo accepts text that is not in the list, so a stored port missing from the
             ' current port list is still shown.
-            ComboBoxInputPort.Text = CStr(.m_InputCommPort)
+            ComboBoxInputPort.Text = .m_InputCommPort
 
             'INPUT RATE
-            Dim RateList() As Integer
             ComboBoxInputRate.Items.Clear()
-            RateList = .GetCommRates()
-            For Each RateItem As Integer In RateList
+            For Each RateItem As Integer In .GetCommRates()
                 ComboBoxInputRate.Items.Add(RateItem)
             Next
-            ComboBoxInputRate.Text = CStr(.m_InputCommRate)
+            ComboBoxInputRate.Text = .m_InputCommRate
 
         End With
     End Sub
@@ -215,22 +211,18 @@ Public Class FormOptions
         With PilotAid.Main.MyFormMain
 
             ' OUTPUT PORT
-            Dim PortList() As String
             ComboBoxOutputPort.Items.Clear()
-            PortList = .GetCommPorts()
-            For Each PortItem As String In PortList
+            For Each PortItem As String In .GetCommPorts()
                 ComboBoxOutputPort.Items.Add(PortItem)
             Next
-            ComboBoxOutputPort.Text = CStr(.m_OutputCommPort)
+            ComboBoxOutputPort.Text = .m_OutputCommPort
 
             'OUTPUT RATE
-            Dim RateList() As Integer
             ComboBoxOutputRate.Items.Clear()
-            RateList = .GetCommRates()
-            For Each RateItem As Integer In RateList
+            For Each RateItem As Integer In .GetCommRates()
                 ComboBoxOutputRate.Items.Add(RateItem)
             Next
-            ComboBoxOutputRate.Text = CStr(.m_OutputCommRate)
+            ComboBoxOutputRate.Text = .m_OutputCommRate
 
             'OUTPUT
             CheckBoxOutputSendArrival.Checked = .m_OutputSendWaypointArrival
@@ -261,7 +253,7 @@ Public Class FormOptions
             CheckBoxMiscIndicateBearing.Checked = .MenuItemViewIndicateBearing.Checked
             CheckBoxMiscOnTop.Checked = .MenuItemViewOnTop.Checked
             ' 0.8 is shown as "80%", matching what MiscGet strips.
-            TextBoxMiscOpacity.Text = CStr(Format(.Opacity, "0%"))
+            TextBoxMiscOpacity.Text = Format(.Opacity, "0%")
 
         End With
     End Sub
@@ -290,10 +282,10 @@ Public Class FormOptions
         ' check if comm changed
         If restartRequired Then
             With PilotAid.Main.MyFormMain
-                ' A mode of 0 starts mode 1, so applying a port or rate change always leaves the
-                ' link running.
-                If .m_OffsetMode = 0 Then
-                    .OffsetStart(1)
+                ' Off starts Manual, so applying a port or rate change always leaves the link
+                ' running.
+                If .m_OffsetMode = FormMain.OffsetModes.Off Then
+                    .OffsetStart(FormMain.OffsetModes.Manual)
                 Else
                     Dim Mode As Integer
                     ' The mode is read before OffsetStop so the same mode can be started again on
