@@ -92,7 +92,7 @@ Partial Public Class FormSimulator
         Dim GraphicsXtePanel As Graphics = PanelXte.CreateGraphics
 
         ' The Gain box scales how far the XTE moves for a given bearing in each step.
-        Dim GPS_ShiftTime As Double = CType(TextBoxGain.Text, Double)
+        Dim Gain As Double = CType(TextBoxGain.Text, Double)
 
         With MyFormMain
             '' Track inputs
@@ -120,10 +120,6 @@ Partial Public Class FormSimulator
             Dim BearingPreviousX As Integer = 0
             Dim BearingPreviousY As Integer = CType(BitmapBearing.Height - (.m_OutputBearingLast - BearingMin) _
                         * BitmapBearing.Height / (BearingMax - BearingMin), Integer)
-            '' First Step
-            Dim Step1 As Double = .TrackAdjust(-.m_TrackBandwidthAdjust) * .m_TrackBandwidth / .m_InputApbInterval
-            Dim Step2 As Double = .m_TrackDamping
-
             Dim i As Integer
 
             ' There is one step per interval across the display time. Example: 300 s at an
@@ -219,7 +215,7 @@ Partial Public Class FormSimulator
                 ' travel. The real-time wait treats the interval as seconds, so the 3600 turns a
                 ' per-hour speed into distance per step. Example: gain 1, speed 6, interval 2,
                 ' bearing 10 gives 6 * 2 * 0.174 / 3600 = 0.00058 added.
-                .m_InputXte = .m_InputXte + GPS_ShiftTime _
+                .m_InputXte = .m_InputXte + Gain _
                         * .m_TrackBoatSpeed * .m_InputApbInterval * _
                         Math.Sin(.m_OutputBearing * Math.PI / 180) / 3600
 
