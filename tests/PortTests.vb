@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs on the serial ports: FormMain with its own Nmea183 ports on navpilot's
+''' What runs on the serial ports: FormMain with its own Nmea183 ports on navpilot's
 ''' pseudo-terminals.
 ''' </summary>
 Public Class PortTests

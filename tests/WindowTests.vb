@@ -1,7 +1,7 @@
 Imports System.Drawing
 
 ''' <summary>
-''' The jobs that need no serial port: the start without ports, and the windows.
+''' What needs no serial port: the start without ports, and the windows.
 ''' </summary>
 Public Class WindowTests
 
