@@ -88,11 +88,19 @@ Public Class Harness
     End Sub
 
     ''' <summary>
-    ''' Sends an APB sentence with its checksum; xte holds the magnitude and the direction to steer.
+    ''' Sends the navigation program's APB sentence (talker GP).
     ''' </summary>
     Public Sub SendApb(ByVal xte As String, ByVal bearing As String)
-        Send(WithChecksum("$GPAPB,A,A," & xte & ",N,V,V," & bearing & ",M,W1," & bearing & ",M," & bearing & ",M"))
+        Send(Apb(xte, bearing, "GP"))
     End Sub
+
+    ''' <summary>
+    ''' An APB sentence with its checksum, by default as PilotAid sends it (talker EC); xte holds
+    ''' the magnitude and the direction to steer, and bearing fills all three bearings.
+    ''' </summary>
+    Public Shared Function Apb(ByVal xte As String, ByVal bearing As String, Optional ByVal talker As String = "EC") As String
+        Return WithChecksum("$" & talker & "APB,A,A," & xte & ",N,V,V," & bearing & ",M,W1," & bearing & ",M," & bearing & ",M")
+    End Function
 
     Public Shared Function WithChecksum(ByVal sentence As String) As String
         Dim sum As Integer = 0

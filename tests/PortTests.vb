@@ -1,3 +1,5 @@
+Imports PilotAid.Tests.Harness
+
 ''' <summary>
 ''' What runs on the serial ports: FormMain with its own Nmea183 ports on navpilot's
 ''' pseudo-terminals.
@@ -10,15 +12,11 @@ Public Class PortTests
     Private Const ToolbarConfig As Integer = 5
     Private Const ToolbarDodgePos1 As Integer = 9
 
-    Private Shared Function Apb(ByVal xte As String, ByVal bearing As String) As String
-        Return Harness.WithChecksum("$ECAPB,A,A," & xte & ",N,V,V," & bearing & ",M,W1," & bearing & ",M," & bearing & ",M")
-    End Function
-
     <Fact>
     Public Sub StartOpensThePortsInManualAndSendsWhatWaits()
         Dim state As String = "", lines As New List(Of String)
         ' The navigation program is sending before PilotAid starts.
-        Dim waiting As String = Harness.WithChecksum("$GPAPB,A,A,0.010,L,N,V,V,100.0,M,W1,100.0,M,100.0,M")
+        Dim waiting As String = Apb("0.010,L", "100.0", "GP")
         Using h As New Harness(ports:=True, waiting:=String.Join(vbLf, Enumerable.Repeat(waiting, 10)), start:=False)
             Harness.OnModal(AddressOf Main.Main, Sub(form)
                                                     state = Main.MyFormMain.StatusBar.Panels(0).Text
@@ -189,7 +187,7 @@ Public Class PortTests
                 Dim input As ListBox = Main.MyFormOptions.ListBoxInputData
                 h.SendApb("0.000,R", "100.0")
                 Assert.Equal(Apb("0.000,R", "100.0"), h.NextLine())
-                Assert.Equal(Harness.WithChecksum("$GPAPB,A,A,0.000,R,N,V,V,100.0,M,W1,100.0,M,100.0,M"), input.SelectedItem)
+                Assert.Equal(Apb("0.000,R", "100.0", "GP"), input.SelectedItem)
                 Assert.Equal(Apb("0.000,R", "100.0"), Main.MyFormOptions.ListBoxOutputData.SelectedItem)
 
                 h.Send("$GPAPB,A,A,0.000,R,N,V,V,120.0,M,W1,120.0,M,120.0,M*00")
