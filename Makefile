@@ -10,7 +10,7 @@ test: $(STUBS)
 
 run: $(STUBS)
 	dotnet build src -c Release -o $(BUILD)
-	cd $(BUILD) && { ./navpilot . $(SIM) <&0 & sim=$$!; sleep 1; \
+	cd $(BUILD) && exec 3<&0 && { ./navpilot . $(SIM) <&3 & sim=$$!; sleep 1; \
 		LD_PRELOAD=$$PWD/libptyioctl.so mono PilotAid.exe; kill $$sim; }
 
 $(BUILD)/lib%.so: stubs/%.c
